@@ -732,7 +732,7 @@ Partial Public Class Form1
         saveBtnConfig(myBtn)
         Form2.Show()
         For x As Integer = 0 To 28
-            Clear(FenUSBDevice.Outputs.DataBuf, 0, FenUSBDevice.Outputs.DataBuf.Length)
+            Array.Clear(FenUSBDevice.Outputs.DataBuf, 0, FenUSBDevice.Outputs.DataBuf.Length)
             SendBtn(x)
             If Not FenUSBDevice.WriteOutput() Then
                 Form2.Close()
@@ -1217,7 +1217,7 @@ Partial Public Class Form1
             Next
             textWriter.WriteEndElement()
             textWriter.WriteEndDocument()
-            textWriter.Close()
+            textWriter.Flush()
             MessageBox.Show("Data Saved Successfully")
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Save File Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand)
