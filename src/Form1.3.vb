@@ -566,7 +566,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click, SendPrgBtn.Click
         SendPrg()
     End Sub
 
@@ -714,10 +714,6 @@ Partial Public Class Form1
     Private Sub StatusBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusBtn.Click
         findDevice()
         MessageBox.Show(ProgramStatusLabel.Text, "Device Status")
-    End Sub
-
-    Private Sub SendPrgBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendPrgBtn.Click
-        SendPrg()
     End Sub
 
     ''' <summary>
