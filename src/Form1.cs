@@ -387,15 +387,14 @@ namespace LandeVel
                 sfd.FileName = currFilePath;
                 currFilePath = sfd.FileName;
                 StatusBar.Text = "Saving file...";
-                // The file is opened before the try block, so an error opening it is not caught by
-                // the handler below.
-                XmlTextWriter textWriter = new XmlTextWriter(currFilePath, System.Text.Encoding.UTF8);
-                // Writes a standalone XML declaration in UTF-8.
-                textWriter.WriteStartDocument(true);
-                textWriter.Formatting = Formatting.Indented;
-                textWriter.Indentation = 2;
+                XmlTextWriter textWriter = null;
                 try
                 {
+                    textWriter = new XmlTextWriter(currFilePath, System.Text.Encoding.UTF8);
+                    // Writes a standalone XML declaration in UTF-8.
+                    textWriter.WriteStartDocument(true);
+                    textWriter.Formatting = Formatting.Indented;
+                    textWriter.Indentation = 2;
                     // Root element, holding the five global mode flags followed by one Button
                     // element per programming button.
                     textWriter.WriteStartElement("CtrlConfig");
@@ -526,9 +525,6 @@ namespace LandeVel
 
                     textWriter.WriteEndDocument();
                     textWriter.Flush();
-                    // The writer is only flushed and closed on the success path; if writing
-                    // throws, the error message is shown and the file handle stays with the
-                    // writer.
                     textWriter.Close();
                     MessageBox.Show("Data Saved Successfully");
                 }
@@ -541,6 +537,8 @@ namespace LandeVel
                     Exception ex2 = ex;
                     MessageBox.Show(ex2.Message, "Save File Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
                     Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
+                    if (textWriter != null)
+                        textWriter.Close();
                 }
             }
         }
