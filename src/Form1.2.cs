@@ -211,8 +211,7 @@ namespace LandeVel
                 Byte17 = 0;
 
             // A nonzero audio value wins and forces both speaker bytes to 0. When audio is 0, each
-            // speaker byte is written only if it is positive; otherwise it keeps its previous
-            // buffer contents.
+            // speaker byte gets its value, or 0 when it is not positive.
             if (Byte15 > 0)
             {
                 // A plain unchecked cast, so values above 255 keep only their low byte.
@@ -227,9 +226,17 @@ namespace LandeVel
                 {
                     FenUSBDevice.Outputs.DataBuf[16] = (byte)Byte16;
                 }
+                else
+                {
+                    FenUSBDevice.Outputs.DataBuf[16] = 0;
+                }
                 if (Byte17 > 0)
                 {
                     FenUSBDevice.Outputs.DataBuf[17] = (byte)Byte17;
+                }
+                else
+                {
+                    FenUSBDevice.Outputs.DataBuf[17] = 0;
                 }
             }
 
@@ -778,7 +785,7 @@ namespace LandeVel
 				LandeVel.My.MyProject.Forms.Form2.DeviceStatusTex.AppendText("activate buttons (8-15): " + Math.Abs(Result).ToString() + Environment.NewLine);
 
 				//17-24
-				Pow2 = 2;
+				Pow2 = 128;
 				Result = 0;
 				for (int j = 16; j <= 17; j++)
 				{
@@ -811,7 +818,7 @@ namespace LandeVel
 
 				//17-24
 				Pow2 = 128;
-				// Unlike the activate line, this group uses weights 128 and 64, matching byte 12
+				// As in the activate line, this group uses weights 128 and 64, matching byte 12
 				// in SendBtn.
 				Result = 0;
 				for (int j = 16; j <= 17; j++)
