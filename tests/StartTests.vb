@@ -46,4 +46,16 @@ Public Class StartTests
                 Assert.Empty(Application.OpenForms.OfType(Of AboutMitador)())
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Form3ShowsItsProgressAboveItsPanel()
+        UI.Run(
+            Sub()
+                Dim loading As New Form3()
+                loading.Show()
+                For Each shown As Control In {loading.ProgressBar1, loading.Label1}
+                    Assert.Same(shown, loading.GetChildAtPoint(shown.Location + New Drawing.Size(2, 2)))
+                Next
+            End Sub)
+    End Sub
 End Class
