@@ -9,7 +9,7 @@ Module Module1
     Public Declare Function GetCurrentThreadId Lib "kernel32" () As Long
     Public Declare Function SetWindowsHookEx Lib "user32" Alias "SetWindowsHookExA" (idHook As Long, ByVal lpfn As Long, ByVal hmod As Long, ByVal dwThreadId As Long) As Long
     Public Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Long, ByVal hWndInsertAfter As Long, ByVal x As Long, ByVal y As Long, ByVal cx As Long, ByVal cy As Long, ByVal wFlags As Long) As Long
-    Public Declare Function GetWindowRect Lib "user32" (ByVal hwnd As Long, lpRect As RECT) As Long
+    Public Declare Function GetWindowRect Lib "user32" (ByVal hwnd As Long, ByRef lpRect As RECT) As Long
 
     Public Const GWL_HINSTANCE = (-6)
     Public Const SWP_NOSIZE = &H1
@@ -25,10 +25,10 @@ Module Module1
     Public hHook As Long
 
     Public Structure RECT
-        Dim Left As Long
-        Dim Top As Long
-        Dim Right As Long
-        Dim Bottom As Long
+        Dim Left As Integer
+        Dim Top As Integer
+        Dim Right As Integer
+        Dim Bottom As Integer
     End Structure
 
     ''' <summary>
@@ -55,6 +55,7 @@ Module Module1
 
         If lMsg = HCBT_ACTIVATE Then 'The system is about to activate a window.
             ' wParam is the handle of the window being activated.
+            GetWindowRect(Form1.Handle, rectApp)
             GetWindowRect(wParam, rectMB)
             xPos = rectApp.Left + (rectApp.Right - rectApp.Left) / 2 - (rectMB.Right - rectMB.Left) / 2
             yPos = rectApp.Top + (rectApp.Bottom - rectApp.Top) / 2 - (rectMB.Bottom - rectMB.Top) / 2
