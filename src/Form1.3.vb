@@ -172,9 +172,13 @@ Partial Public Class Form1
             FenUSBDevice.Outputs.DataBuf(15) = &H0
             If Ver1Value > 0 Then
                 FenUSBDevice.Outputs.DataBuf(16) = CByte(Ver1Value)
+            Else
+                FenUSBDevice.Outputs.DataBuf(16) = &H0
             End If
             If Ver2Value > 0 Then
                 FenUSBDevice.Outputs.DataBuf(17) = CByte(Ver2Value)
+            Else
+                FenUSBDevice.Outputs.DataBuf(17) = &H0
             End If
         End If
 
@@ -246,7 +250,7 @@ Partial Public Class Form1
 
             Byteint = 0
 
-            If (Byteint = 2 Or 3) Then
+            If (SaveBtnStruct(c).BtnActionType = 2 Or SaveBtnStruct(c).BtnActionType = 3) Then
                 Byteint = deviceArray(c, 12)
                 SaveBtnStruct(c).BtnActionTimerVal = Byteint
             End If
@@ -373,7 +377,7 @@ Partial Public Class Form1
 
             Byteint = 0
 
-            If (Byteint = 2 Or 3) Then
+            If (SaveBtnStruct(c).BtnActionType = 2 Or SaveBtnStruct(c).BtnActionType = 3) Then
                 Byteint = deviceArray(c, 13)
                 SaveBtnStruct(c).BtnActionTimerVal = Byteint
             End If
@@ -535,7 +539,9 @@ Partial Public Class Form1
                 StatusBar.Text = "Ready"
         End Select
         reloadForm()
-        downloadBtn.Enabled = True
+        If connected Then
+            downloadBtn.Enabled = True
+        End If
 
     End Sub
 

@@ -104,9 +104,10 @@ Public Class DeviceTests
                 Assert.Empty(Application.OpenForms.OfType(Of Form2)())
                 UI.Answers.Enqueue("No")
                 form.NewToolStripButton.PerformClick()
+                Assert.False(form.downloadBtn.Enabled)
                 form.Btn01.PerformClick()
                 form.Port1ChkBox.Checked = True
-                form.downloadBtn.PerformClick()
+                form.GetType().GetMethod("downloadBtn_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form.downloadBtn, EventArgs.Empty})
                 Assert.True(form.Port1ChkBox.Checked)
                 Assert.Equal("Send Program: No USB device is connected. The program was not sent.", UI.Seen.First())
                 Assert.Equal("Read From Device: No device is connected.", UI.Seen.Last())
