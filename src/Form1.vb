@@ -15,7 +15,7 @@ Partial Public Class Form1
     Private Sub SendBtn(ByVal x As Integer)
         FenUSBDevice.Outputs.DataBuf(1) = CByte(BtnStruct(x).BtnID)
 
-        Dim takeOK As Integer = 0
+        Dim timerValue As Integer = 0
 
         If (BtnStruct(x).BtnActionType = 0) Then
             FenUSBDevice.Outputs.DataBuf(2) = &H0
@@ -29,13 +29,13 @@ Partial Public Class Form1
             End If
             ' The timer byte is written only for action types 2 and 3. A negative value becomes 60
             ' and anything above 255 is capped at 255, so it fits in one byte.
-            takeOK = BtnStruct(x).BtnActionTimerVal
-            If takeOK < 0 Then
-                takeOK = 60
-            ElseIf takeOK > 255 Then
-                takeOK = 255
+            timerValue = BtnStruct(x).BtnActionTimerVal
+            If timerValue < 0 Then
+                timerValue = 60
+            ElseIf timerValue > 255 Then
+                timerValue = 255
             End If
-            FenUSBDevice.Outputs.DataBuf(13) = CByte(takeOK)
+            FenUSBDevice.Outputs.DataBuf(13) = CByte(timerValue)
         End If
 
         ' Any positive delay is sent as 1 and anything else as 0, so only on or off reaches the
@@ -141,26 +141,26 @@ Partial Public Class Form1
         FenUSBDevice.Outputs.DataBuf(12) = CByte(Math.Abs(runningSUM))
 
         ' Wig-wag values outside 0 to 5 are sent as 0.
-        Dim WigWgOK As Integer
-        WigWgOK = BtnStruct(x).WigWagValue
-        If WigWgOK < 0 Or WigWgOK > 5 Then
-            WigWgOK = 0
+        Dim wigWag As Integer
+        wigWag = BtnStruct(x).WigWagValue
+        If wigWag < 0 Or wigWag > 5 Then
+            wigWag = 0
         End If
-        FenUSBDevice.Outputs.DataBuf(14) = CByte(WigWgOK)
+        FenUSBDevice.Outputs.DataBuf(14) = CByte(wigWag)
 
-        Dim AudValue, Ver1Value, Ver2Value As Integer
+        Dim AudValue, Spk1Value, Spk2Value As Integer
         AudValue = BtnStruct(x).SirenaudioValue
-        Ver1Value = BtnStruct(x).Sirenspk1Value
-        Ver2Value = BtnStruct(x).Sirenspk2Value
+        Spk1Value = BtnStruct(x).Sirenspk1Value
+        Spk2Value = BtnStruct(x).Sirenspk2Value
 
         If AudValue <= 0 Then
             AudValue = 0
         End If
-        If Ver1Value <= 0 Then
-            Ver1Value = 0
+        If Spk1Value <= 0 Then
+            Spk1Value = 0
         End If
-        If Ver2Value <= 0 Then
-            Ver2Value = 0
+        If Spk2Value <= 0 Then
+            Spk2Value = 0
         End If
         ' A positive audio value wins. The two speaker bytes are then forced to 0, so audio and
         ' speaker tones are never sent together.
@@ -170,13 +170,13 @@ Partial Public Class Form1
             FenUSBDevice.Outputs.DataBuf(17) = &H0
         ElseIf AudValue = 0 Then
             FenUSBDevice.Outputs.DataBuf(15) = &H0
-            If Ver1Value > 0 Then
-                FenUSBDevice.Outputs.DataBuf(16) = CByte(Ver1Value)
+            If Spk1Value > 0 Then
+                FenUSBDevice.Outputs.DataBuf(16) = CByte(Spk1Value)
             Else
                 FenUSBDevice.Outputs.DataBuf(16) = &H0
             End If
-            If Ver2Value > 0 Then
-                FenUSBDevice.Outputs.DataBuf(17) = CByte(Ver2Value)
+            If Spk2Value > 0 Then
+                FenUSBDevice.Outputs.DataBuf(17) = CByte(Spk2Value)
             Else
                 FenUSBDevice.Outputs.DataBuf(17) = &H0
             End If
