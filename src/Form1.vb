@@ -234,111 +234,85 @@ Partial Public Class Form1
 
         For c = 0 To 28 Step 1
 
-            Dim Byte3aryStr As String = ""
-            Dim Byte4aryStr As String = ""
-            Dim Byte5aryStr As String = ""
-            Dim Byte6aryStr As String = ""
-            Dim ArryAGNDS As String = ""
-            Dim Byteint As Byte = 0
+            Dim Binary1 As String = ""
+            Dim Binary2 As String = ""
+            Dim Binary3 As String = ""
+            Dim Binary4 As String = ""
+            Dim BinaryValue As String = ""
 
-            Byteint = deviceArray(c, 0)
-            SaveBtnStruct(c).BtnID = CSByte(Byteint)
+            SaveBtnStruct(c).BtnID = CSByte(deviceArray(c, 0))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 1)
-            SaveBtnStruct(c).BtnActionType = CSByte(Byteint)
-
-            Byteint = 0
+            SaveBtnStruct(c).BtnActionType = CSByte(deviceArray(c, 1))
 
             If (SaveBtnStruct(c).BtnActionType = 2 Or SaveBtnStruct(c).BtnActionType = 3) Then
-                Byteint = deviceArray(c, 12)
-                SaveBtnStruct(c).BtnActionTimerVal = Byteint
+                SaveBtnStruct(c).BtnActionTimerVal = deviceArray(c, 12)
             End If
 
-            Byteint = 0
-            Byteint = deviceArray(c, 2)
-            SaveBtnStruct(c).DualDelayValue = CSByte(Byteint)
-
-            Byteint = 0
-            Byteint = deviceArray(c, 3)
+            SaveBtnStruct(c).DualDelayValue = CSByte(deviceArray(c, 2))
 
             ' PadLeft(8) keeps every byte at exactly 8 characters, most significant bit first.
             ' Without it, character positions would not line up with port numbers. For example,
             ' 160 becomes "10100000".
-            Byte3aryStr = Convert.ToString((deviceArray(c, 3)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 4)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 5)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 3), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 4), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 5), 2).PadLeft(8, "0")
 
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3
             ' 24 bits minus the 4 unused low bits of the last byte leaves the 20 APorts values
             ' that SendBtn packs.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 4, 4)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 4, 4)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
+            For k = 0 To (BinaryValue.Length - 1) Step 1
                 ' Each character is "0" or "1", so Val stores 0 or 1.
-                SaveBtnStruct(c).APorts(k) = Val(ArryAGNDS.ElementAt(k))
+                SaveBtnStruct(c).APorts(k) = Val(BinaryValue.ElementAt(k))
             Next
 
-            Byteint = 0
-            Byteint = deviceArray(c, 4)
-
-            Byte3aryStr = Convert.ToString((deviceArray(c, 6)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 7)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 8)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 6), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 7), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 8), 2).PadLeft(8, "0")
 
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3
             ' 24 bits minus 6 unused bits leaves 18 ABtns values.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 6, 6)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 6, 6)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).ABtns(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).ABtns(k) = Val(BinaryValue.ElementAt(k))
             Next
 
-            Byteint = 0
-            Byteint = deviceArray(c, 4)
-
-            Byte3aryStr = Convert.ToString((deviceArray(c, 9)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 10)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 11)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 9), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 10), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 11), 2).PadLeft(8, "0")
 
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3
             ' 24 bits minus 6 unused bits leaves 18 DBtns values.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 6, 6)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 6, 6)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).DBtns(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).DBtns(k) = Val(BinaryValue.ElementAt(k))
             Next
-            Byteint = 0
-            Byteint = deviceArray(c, 13)
-            SaveBtnStruct(c).WigWagValue = CSByte(Byteint)
+            SaveBtnStruct(c).WigWagValue = CSByte(deviceArray(c, 13))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 14)
-            SaveBtnStruct(c).SirenaudioValue = CSByte(Byteint)
+            SaveBtnStruct(c).SirenaudioValue = CSByte(deviceArray(c, 14))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 15)
-            SaveBtnStruct(c).Sirenspk1Value = CSByte(Byteint)
+            SaveBtnStruct(c).Sirenspk1Value = CSByte(deviceArray(c, 15))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 16)
-            SaveBtnStruct(c).Sirenspk2Value = CSByte(Byteint)
+            SaveBtnStruct(c).Sirenspk2Value = CSByte(deviceArray(c, 16))
 
 
-            Byte3aryStr = Convert.ToString((deviceArray(c, 17)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 18)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 19)), 2).PadLeft(8, "0")
-            Byte6aryStr = Convert.ToString((deviceArray(c, 20)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 17), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 18), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 19), 2).PadLeft(8, "0")
+            Binary4 = Convert.ToString(deviceArray(c, 20), 2).PadLeft(8, "0")
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr & Byte6aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3 & Binary4
             ' 32 bits minus the 2 unused low bits leaves 30 LightbarOptions values.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 2)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 2)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).LightbarOptions(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).LightbarOptions(k) = Val(BinaryValue.ElementAt(k))
             Next
 
         Next
@@ -361,106 +335,80 @@ Partial Public Class Form1
 
         For c = 0 To 28 Step 1
 
-            Dim Byte3aryStr As String = ""
-            Dim Byte4aryStr As String = ""
-            Dim Byte5aryStr As String = ""
-            Dim Byte6aryStr As String = ""
-            Dim ArryAGNDS As String = ""
-            Dim Byteint As Byte = 0
+            Dim Binary1 As String = ""
+            Dim Binary2 As String = ""
+            Dim Binary3 As String = ""
+            Dim Binary4 As String = ""
+            Dim BinaryValue As String = ""
 
-            Byteint = deviceArray(c, 1)
-            SaveBtnStruct(c).BtnID = CSByte(Byteint)
+            SaveBtnStruct(c).BtnID = CSByte(deviceArray(c, 1))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 2)
-            SaveBtnStruct(c).BtnActionType = CSByte(Byteint)
-
-            Byteint = 0
+            SaveBtnStruct(c).BtnActionType = CSByte(deviceArray(c, 2))
 
             If (SaveBtnStruct(c).BtnActionType = 2 Or SaveBtnStruct(c).BtnActionType = 3) Then
-                Byteint = deviceArray(c, 13)
-                SaveBtnStruct(c).BtnActionTimerVal = Byteint
+                SaveBtnStruct(c).BtnActionTimerVal = deviceArray(c, 13)
             End If
 
-            Byteint = 0
-            Byteint = deviceArray(c, 3)
-            SaveBtnStruct(c).DualDelayValue = CSByte(Byteint)
+            SaveBtnStruct(c).DualDelayValue = CSByte(deviceArray(c, 3))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 4)
-
-            Byte3aryStr = Convert.ToString((deviceArray(c, 4)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 5)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 6)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 4), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 5), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 6), 2).PadLeft(8, "0")
 
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3
             ' The 20 APorts bits, as in the packing of bytes 4 to 6.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 4, 4)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 4, 4)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).APorts(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).APorts(k) = Val(BinaryValue.ElementAt(k))
             Next
 
-            Byteint = 0
-            Byteint = deviceArray(c, 4)
-
-            Byte3aryStr = Convert.ToString((deviceArray(c, 7)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 8)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 9)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 7), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 8), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 9), 2).PadLeft(8, "0")
 
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3
             ' The 18 ABtns bits from bytes 7 to 9.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 6, 6)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 6, 6)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).ABtns(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).ABtns(k) = Val(BinaryValue.ElementAt(k))
             Next
 
-            Byteint = 0
-            Byteint = deviceArray(c, 4)
-
-            Byte3aryStr = Convert.ToString((deviceArray(c, 10)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 11)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 12)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 10), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 11), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 12), 2).PadLeft(8, "0")
 
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3
             ' The 18 DBtns bits from bytes 10 to 12.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 6, 6)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 6, 6)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).DBtns(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).DBtns(k) = Val(BinaryValue.ElementAt(k))
             Next
-            Byteint = 0
-            Byteint = deviceArray(c, 14)
-            SaveBtnStruct(c).WigWagValue = CSByte(Byteint)
+            SaveBtnStruct(c).WigWagValue = CSByte(deviceArray(c, 14))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 15)
-            SaveBtnStruct(c).SirenaudioValue = CSByte(Byteint)
+            SaveBtnStruct(c).SirenaudioValue = CSByte(deviceArray(c, 15))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 16)
-            SaveBtnStruct(c).Sirenspk1Value = CSByte(Byteint)
+            SaveBtnStruct(c).Sirenspk1Value = CSByte(deviceArray(c, 16))
 
-            Byteint = 0
-            Byteint = deviceArray(c, 17)
-            SaveBtnStruct(c).Sirenspk2Value = CSByte(Byteint)
+            SaveBtnStruct(c).Sirenspk2Value = CSByte(deviceArray(c, 17))
 
 
-            Byte3aryStr = Convert.ToString((deviceArray(c, 18)), 2).PadLeft(8, "0")
-            Byte4aryStr = Convert.ToString((deviceArray(c, 19)), 2).PadLeft(8, "0")
-            Byte5aryStr = Convert.ToString((deviceArray(c, 20)), 2).PadLeft(8, "0")
-            Byte6aryStr = Convert.ToString((deviceArray(c, 21)), 2).PadLeft(8, "0")
+            Binary1 = Convert.ToString(deviceArray(c, 18), 2).PadLeft(8, "0")
+            Binary2 = Convert.ToString(deviceArray(c, 19), 2).PadLeft(8, "0")
+            Binary3 = Convert.ToString(deviceArray(c, 20), 2).PadLeft(8, "0")
+            Binary4 = Convert.ToString(deviceArray(c, 21), 2).PadLeft(8, "0")
 
-            ArryAGNDS = Byte3aryStr & Byte4aryStr & Byte5aryStr & Byte6aryStr
+            BinaryValue = Binary1 & Binary2 & Binary3 & Binary4
             ' The 30 light-bar bits from bytes 18 to 21.
-            ArryAGNDS = ArryAGNDS.Remove(ArryAGNDS.Length - 2)
+            BinaryValue = BinaryValue.Remove(BinaryValue.Length - 2)
 
-            For k = 0 To (ArryAGNDS.Length - 1) Step 1
-                SaveBtnStruct(c).LightbarOptions(k) = Val(ArryAGNDS.ElementAt(k))
+            For k = 0 To (BinaryValue.Length - 1) Step 1
+                SaveBtnStruct(c).LightbarOptions(k) = Val(BinaryValue.ElementAt(k))
             Next
 
         Next
