@@ -5,9 +5,6 @@ Public NotInheritable Class SplashScreen1
         ' The form stays up for half a second; the first tick opens Form1 and closes this form.
         Timer1.Interval = 500
         Timer1.Start()
-        If My.Application.Info.Title <> "" Then
-
-        End If
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
