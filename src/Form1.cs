@@ -376,10 +376,8 @@ namespace LandeVel
             }
             else
             {
-                object portCount;
                 int i;
                 SaveFileDialog sfd;
-                string portName = "";
                 bool temp;
                 // The dialog is never shown; the path is only run through FileName and read back.
                 sfd = new SaveFileDialog();
@@ -489,35 +487,25 @@ namespace LandeVel
                         textWriter.WriteEndElement();
 
                         textWriter.WriteStartElement("Speaker1Value");
-                        short num1 = BtnStruct[i].Sirenspk1Value;
-                        textWriter.WriteString(Convert.ToString(num1));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].Sirenspk1Value));
                         textWriter.WriteEndElement();
                         textWriter.WriteStartElement("Speaker2Value");
-                        short num2 = BtnStruct[i].Sirenspk2Value;
-                        textWriter.WriteString(Convert.ToString(num2));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].Sirenspk2Value));
                         textWriter.WriteEndElement();
                         textWriter.WriteStartElement("SirenAudioValue");
-                        short num3 = BtnStruct[i].SirenaudioValue;
-                        textWriter.WriteString(Convert.ToString(num3));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].SirenaudioValue));
                         textWriter.WriteEndElement();
                         textWriter.WriteStartElement("DualDelayValue");
-                        short num4 = BtnStruct[i].DualDelayValue;
-                        textWriter.WriteString(Convert.ToString(num4));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].DualDelayValue));
                         textWriter.WriteEndElement();
                         textWriter.WriteStartElement("ActionButtonType");
-                        short num5 = BtnStruct[i].BtnActionType;
-                        textWriter.WriteString(Convert.ToString(num5));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].BtnActionType));
                         textWriter.WriteEndElement();
                         textWriter.WriteStartElement("TimerValue");
-                        // The timer value is boxed into an object and converted with
-                        // Convert.ToString, so its text follows whatever type BtnActionTimerVal
-                        // has.
-                        portCount = BtnStruct[i].BtnActionTimerVal;
-                        textWriter.WriteString(Convert.ToString(portCount));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].BtnActionTimerVal));
                         textWriter.WriteEndElement();
                         textWriter.WriteStartElement("WigWagOptions");
-                        sbyte num6 = BtnStruct[i].WigWagValue;
-                        textWriter.WriteString(Convert.ToString(num6));
+                        textWriter.WriteString(Convert.ToString(BtnStruct[i].WigWagValue));
                         textWriter.WriteEndElement();
                         textWriter.WriteEndElement(); // Close Button                  
                     }
@@ -530,13 +518,9 @@ namespace LandeVel
                 }
                 catch (Exception ex)
                 {
-                    // Visual Basic runtime error bookkeeping brackets the message box; the
-                    // exception is reported to the user and then swallowed, so the caller cannot
+                    // The exception is reported to the user and then swallowed, so the caller cannot
                     // tell that saving failed.
-                    Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex);
-                    Exception ex2 = ex;
-                    MessageBox.Show(ex2.Message, "Save File Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
-                    Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
+                    MessageBox.Show(ex.Message, "Save File Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
                     if (textWriter != null)
                         textWriter.Close();
                 }
