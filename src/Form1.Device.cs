@@ -66,7 +66,6 @@ namespace LandeVel
             }
 
             // Fill byte 3 with the Enable Dual Delay Value 
-            Byte15 = 0;
             // Only the sign matters. Any positive delay is sent as 1, and zero or negative is sent
             // as 0.
             Byte15 = BtnStruct[x].DualDelayValue;
@@ -293,7 +292,6 @@ namespace LandeVel
         /// </summary>
         private void ParseBtnData()
         {
-            int sum;
             string binary1;
             string binary2;
             string binary3;
@@ -332,8 +330,6 @@ namespace LandeVel
 
                 tempValue = 0;
                 tempValue = deviceArray[i, 4];
-
-                sum = 0;
 
                 // PadLeft keeps each byte at eight characters, so string position j maps to flag
                 // index j. For example, 0xA0 becomes "10100000".
@@ -467,18 +463,14 @@ namespace LandeVel
             BtnStruct[28].BtnActionType = 1;
         }
         /// <summary>
-        /// Indexes 1..29 of PrgBtnsCol. The properties are set by late binding, so a wrong property
-        /// name fails only at runtime.
+        /// Indexes 1..29 of PrgBtnsCol.
         /// </summary>
         private void ResetBtnColor()
         {
             for (int i = 1; i <= 29; i++)
             {
-                {
-                    var withBlock = PrgBtnsCol[i];
-                    NewLateBinding.LateSetComplex(withBlock, null, "backcolor", new object[] { Color.LightSkyBlue }, null, null, false, true);
-                    NewLateBinding.LateSetComplex(withBlock, null, "forecolor", new object[] { Color.Black }, null, null, false, true);
-                }
+                ((Control)PrgBtnsCol[i]).BackColor = Color.LightSkyBlue;
+                ((Control)PrgBtnsCol[i]).ForeColor = Color.Black;
             }
         }
 
@@ -545,19 +537,17 @@ namespace LandeVel
 
         public int ToDecimal(ref string binary)
     {
-            int i = 1;
             int total = default;
             // The loop counter is a short, so a string longer than 32767 characters throws
             // OverflowException.
-            for (short j = ((short)i); j <= checked(((short)Strings.Len(binary)));
+            for (short j = 1; j <= checked(((short)Strings.Len(binary)));
                 j = checked((short)(j + 1)))
             {
                 total = checked((int)Math.Round(total + Conversions.ToDouble(Strings.Mid(binary, Strings.Len(binary) - j + 1, 1)) * Math.Pow(2, j - 1)));
             }
-            int ToDecimalRet = total;
-            MessageBox.Show(Conversions.ToString(ToDecimalRet));
+            MessageBox.Show(Conversions.ToString(total));
 
-            return ToDecimalRet;
+            return total;
         }
 
         
